@@ -11,7 +11,7 @@ Public Class Main
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'readban file
         On Error Resume Next
-        Dim bannedips() As String
+        Dim bannedips() As String = {}
         bannedips = File.ReadAllLines("IP.dat")
         'rcon bestuurd
         Dim RCON As New QuakeRcon.RCON
@@ -580,9 +580,8 @@ Public Class Main
         Dim Reason As String = txtreason.Text
 
         ' Each file gets one appended line, and Timer4_Tick pairs them by line index, so the three
-        ' must stay aligned. Windows file names ignore case, so "Ip.dat" is the same file as
-        ' "IP.dat".
-        fsip = New FileStream("Ip.dat", FileMode.Append)
+        ' must stay aligned.
+        fsip = New FileStream("IP.dat", FileMode.Append)
         Dim swip As New StreamWriter(fsip)
         swip.WriteLine(playerip)
         swip.Flush()
@@ -652,6 +651,7 @@ Public Class Main
             Dim x() As String
 
             x = File.ReadAllLines("Message.dat")
+            If x.Length = 0 Then Exit Sub
             If j > UBound(x) Then
                 j = 0
             End If
