@@ -8,6 +8,7 @@ Partial Class Main
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+                NotifyIcon1.Dispose() 'Mono's NotifyIcon(IContainer) does not join components; undisposed, its finalizer hangs the exit
             End If
         Finally
             MyBase.Dispose(disposing)

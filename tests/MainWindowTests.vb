@@ -1,7 +1,7 @@
 Public Class MainWindowTests
 
     <Fact>
-    Public Sub TheProgramOpensMainWithItsIconAndQuitInTheTrayMenuClosesIt()
+    Public Sub TheProgramOpensMainWithItsIconAndQuitInTheTrayMenuClosesItAndDisposesTheTrayIcon()
         Dim program As Assembly = GetType(GameServerCommandTools.Main).Assembly
         Dim running As New Thread(Sub() program.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         running.SetApartmentState(ApartmentState.STA)
@@ -20,6 +20,7 @@ Public Class MainWindowTests
         Assert.NotNull(tray.Icon)
         main.Invoke(Sub() tray.ContextMenuStrip.Items("QuitToolStripMenuItem").PerformClick())
         Assert.True(running.Join(10000))
+        Assert.Null(tray.Icon)
     End Sub
 
     <Fact>
