@@ -119,24 +119,28 @@ Public Class Main
                 cntr = cntr + 1
             End If
         Next
-        ' This must run before the grid is cleared below, because it compares each new row with
-        ' the row at the same index from the last tick. The same IP column value with another name
-        ' is reported as a rename. An empty name or a different value is reported as leaving.
-        For i As Integer = 0 To UBound(iets) - 1
-            If spelerscore(i) = DataGridView1.Rows(i).Cells(2).Value.ToString Then
+        ' This must run before the grid is cleared below, because it looks up each row from the
+        ' last tick by its ID among the new players. The same IP column value with another name
+        ' is reported as a rename. An empty name, a different value or a missing ID is reported as
+        ' leaving.
+        For Each rij As DataGridViewRow In DataGridView1.Rows
+            Dim i As Integer = Array.IndexOf(iets, rij.Cells(0).Value)
+            If i >= 0 AndAlso spelerscore(i) = rij.Cells(2).Value.ToString Then
 
-                If spelernaam(i) = DataGridView1.Rows(i).Cells(1).Value.ToString Then
+                If spelernaam(i) = rij.Cells(1).Value.ToString Then
                 Else
                     If spelernaam(i) = "" Then
-                        txtNotifie.Text = txtNotifie.Text & DataGridView1.Rows(i).Cells(1).Value.ToString & " has left the server ! " & Chr(13)
+                        txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & Chr(13)
                     Else
-                        txtNotifie.Text = txtNotifie.Text & DataGridView1.Rows(i).Cells(1).Value.ToString & " Changed his  name to " & spelernaam(i) & Chr(13)
+                        txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " Changed his  name to " & spelernaam(i) & Chr(13)
 
                     End If
                 End If
             Else
-                txtNotifie.Text = txtNotifie.Text & DataGridView1.Rows(i).Cells(1).Value.ToString & " has left the server ! " & Chr(13)
+                txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & Chr(13)
             End If
+        Next
+        For i As Integer = 0 To UBound(iets) - 1
 
             ' A 999 in this field is set to 0, so it never exceeds the max ping.
             If spelerip(i) = 999 Then
@@ -151,8 +155,8 @@ Public Class Main
             Else
 
                 If spelerip(i) > maxping Then
-                    ' highpingkick reads these shared fields on its own thread, so they are set
-                    ' before the thread starts.
+                    ' The box below reads these shared fields. Each highpingkick thread is handed its
+                    ' own ID and name, as a second kick in the same poll overwrites the fields.
                     Variabelen.playermethighping = iets(i)
                     Variabelen.playernaammethighping = spelernaam(i)
 
@@ -167,14 +171,14 @@ Public Class Main
 
                             Variabelen.thrd2 = New Thread(AddressOf highpingkick)
                             Variabelen.thrd2.IsBackground = True
-                            Variabelen.thrd2.Start()
+                            Variabelen.thrd2.Start(New String() {iets(i), spelernaam(i)})
 
                         Else
                         End If
                     Else
                         Variabelen.thrd2 = New Thread(AddressOf highpingkick)
                         Variabelen.thrd2.IsBackground = True
-                        Variabelen.thrd2.Start()
+                        Variabelen.thrd2.Start(New String() {iets(i), spelernaam(i)})
                     End If
 
 
@@ -265,6 +269,16 @@ Public Class Main
         Return value.Replace(";", "").Replace(vbCr, "").Replace(vbLf, "")
     End Function
 
+    ''' <summary>
+    ''' The player grid row whose ID column holds this client number; Nothing when no row does.
+    ''' </summary>
+    Private Function SpelerRij(ByVal clientnummer As String) As DataGridViewRow
+        For Each rij As DataGridViewRow In DataGridView1.Rows
+            If rij.Cells(0).Value = clientnummer Then Return rij
+        Next
+        Return Nothing
+    End Function
+
     Delegate Sub AddJob(ByVal sJob As String)
     ''' <summary>
     ''' From another thread, this re-enters itself through Invoke on txtNotifie, which lives on the
@@ -286,14 +300,14 @@ Public Class Main
     ''' Runs on a background thread and only queues jobs through AddToJob; it never talks to the
     ''' server itself.
     ''' </summary>
-    Private Sub highpingkick()
+    Private Sub highpingkick(ByVal speler As Object)
 
-        AddToJob("say GSCT - Player: " & RconArgument(Variabelen.playernaammethighping) & " will be kicked for high ping ! ")
-        AddToJob("Clientkick " & Variabelen.playermethighping)
+        AddToJob("say GSCT - Player: " & RconArgument(speler(1)) & " will be kicked for high ping ! ")
+        AddToJob("Clientkick " & speler(0))
 
         Variabelen.playermethighping = Nothing
         Variabelen.playernaammethighping = Nothing
-        Variabelen.highpingcounter = Variabelen.highpingcounter + 1
+        Interlocked.Increment(Variabelen.highpingcounter)
 
     End Sub
 
@@ -403,9 +417,9 @@ Public Class Main
     End Sub
 
     Private Sub btnkick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnkick.Click
-        ' txtclientnumber is used both as the grid row index and as the number sent with
-        ' Clientkick, so that row must be the same client.
-        Dim naam As String = DataGridView1.Rows(txtclientnumber.Text).Cells(1).Value.ToString
+        ' txtclientnumber is the client number: it picks the grid row by its ID and is sent with
+        ' Clientkick.
+        Dim naam As String = SpelerRij(txtclientnumber.Text).Cells(1).Value.ToString
         lsttodojobs.Items.Add("say GSCT - Player: " & RconArgument(naam) & " has been kicked ! " & "Reason: " & txtreason.Text)
         lsttodojobs.Items.Add("Clientkick " & txtclientnumber.Text)
         ' The kick is counted when it is queued, not when the server runs it.
@@ -417,7 +431,7 @@ Public Class Main
 
     Private Sub btndumpuser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndumpuser.Click
         'dumpuser data
-        Dim naam As String = DataGridView1.Rows(txtclientnumber.Text).Cells(1).Value.ToString
+        Dim naam As String = SpelerRij(txtclientnumber.Text).Cells(1).Value.ToString
         Dim RCON As New QuakeRcon.RCON
         ' dumpuser is sent the player name, not the client number. Each label gets every matching
         ' value, joined with CR.
@@ -574,9 +588,9 @@ Public Class Main
         Dim fsip As FileStream
         Dim fsnaam As FileStream
         Dim fsreason As FileStream
-        Dim naam As String = DataGridView1.Rows(txtclientnumber.Text).Cells(1).Value.ToString
+        Dim naam As String = SpelerRij(txtclientnumber.Text).Cells(1).Value.ToString
         ' Cells(2) holds spelerscore, the value Timer1_Tick matches against IP.dat.
-        Dim playerip As String = DataGridView1.Rows(txtclientnumber.Text).Cells(2).Value.ToString
+        Dim playerip As String = SpelerRij(txtclientnumber.Text).Cells(2).Value.ToString
         Dim Reason As String = txtreason.Text
 
         ' Each file gets one appended line, and Timer4_Tick pairs them by line index, so the three

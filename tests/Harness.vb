@@ -11,6 +11,11 @@ Public Class Harness
         "0 12 40 Big Al 127.0.0.1:28960 1201 25000 american_army german_panzer" & vbLf &
         "1 3 120 Sniper 127.0.0.2:28960 1202 5000 allied_sas german_wehrmacht" & vbLf
 
+    ''' <summary>The same two after Big Al left client 0 and rejoined as client 2, so IDs and rows differ.</summary>
+    Public Const Rejoined As String =
+        "1 3 120 Sniper 127.0.0.2:28960 1202 5000 allied_sas german_wehrmacht" & vbLf &
+        "2 12 40 Big Al 127.0.0.1:28960 1201 25000 american_army german_panzer" & vbLf
+
     Public ReadOnly Form As New GameServerCommandTools.Main()
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Public ReadOnly PlayersFile As String = Path.Combine(Folder, "players.txt")

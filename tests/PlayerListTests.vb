@@ -34,25 +34,29 @@ Public Class PlayerListTests
     End Sub
 
     <Fact>
-    Public Sub APlayerAboveMaxPingGetsASayAndAKickQueued()
+    Public Sub EachPlayerAboveMaxPingGetsHisOwnSayAndKickQueued()
         Using h As New Harness()
             h.Find(Of TextBox)("txtmaxping").Text = "100"
             h.Tick("Timer1")
             h.WaitFor(Function() h.Jobs().Length = 2)
 
             Assert.Equal({"say GSCT - Player: Sniper will be kicked for high ping ! ", "Clientkick 1"}, h.Jobs())
+            h.Find(Of TextBox)("txtmaxping").Text = "30"
+            h.Tick("Timer1")
+            h.WaitFor(Function() h.Jobs().Length = 6)
+            Assert.Equal({"Clientkick 0", "Clientkick 1", "say GSCT - Player: Big Al will be kicked for high ping ! ", "say GSCT - Player: Sniper will be kicked for high ping ! "}, h.Jobs().Skip(2).OrderBy(Function(j) j))
         End Using
     End Sub
 
     <Fact>
-    Public Sub ANameChangeAndALeaveBetweenTwoPollsAreReported()
+    Public Sub NameChangesAndLeavesBetweenTwoPollsAreReportedWhereverThePlayersAreListed()
         Using h As New Harness()
+            File.AppendAllText(h.PlayersFile, "2 7 60 Lucky 127.0.0.3:28960 1203 25000 a b" & vbLf)
             h.Tick("Timer1")
-            File.WriteAllText(h.PlayersFile, "0 12 40 Big Albert 127.0.0.1:28960 1201 25000 a b" & vbLf & "2 0 50 Newbie 127.0.0.9:28960 1209 25000 a b")
+            File.WriteAllText(h.PlayersFile, "1 3 120 Sniper Wolf 127.0.0.2:28960 1202 5000 a b" & vbLf & "3 0 50 Newbie 127.0.0.9:28960 1209 25000 a b")
             h.Tick("Timer1")
 
-            Assert.Contains("Big Al Changed his  name to Big Albert", h.Text("txtNotifie"))
-            Assert.Contains("Sniper has left the server !", h.Text("txtNotifie"))
+            Assert.Equal("Big Al has left the server ! " & vbCr & "Sniper Changed his  name to Sniper Wolf" & vbCr & "Lucky has left the server ! " & vbCr, h.Text("txtNotifie"))
             Assert.Equal("Newbie", h.Cell("DataGridView1", 1, 1))
         End Using
     End Sub
@@ -60,6 +64,7 @@ Public Class PlayerListTests
     <Fact>
     Public Sub ABannedPlayerIsListedAndKickedByTheNextPoll()
         Using h As New Harness()
+            File.WriteAllText(h.PlayersFile, Harness.Rejoined)
             h.Tick("Timer4")
             h.Tick("Timer1")
             h.Find(Of TextBox)("txtclientnumber").Text = "1"
@@ -94,6 +99,7 @@ Public Class PlayerListTests
     <Fact>
     Public Sub KickQueuesASayAndTheKickAndCountsIt()
         Using h As New Harness()
+            File.WriteAllText(h.PlayersFile, Harness.Rejoined)
             h.Tick("Timer1")
             h.Click("btnrefresh")
             h.Find(Of TextBox)("txtclientnumber").Text = "1"
@@ -109,8 +115,9 @@ Public Class PlayerListTests
     <Fact>
     Public Sub DumpuserShowsThePlayersDetails()
         Using h As New Harness()
+            File.WriteAllText(h.PlayersFile, Harness.Rejoined)
             h.Tick("Timer1")
-            h.Find(Of TextBox)("txtclientnumber").Text = "0"
+            h.Find(Of TextBox)("txtclientnumber").Text = "2"
             h.Click("btndumpuser")
 
             Assert.Equal({"Big Al", "127.0.0.1:28960", "1201", "25000", "american_army", "german_panzer"},
