@@ -30,10 +30,10 @@ Public Class Main
         ' use indexes 0 to 2.
         Dim j As Integer = UBound(nieuwestatus) - 5
 
-        Dim iets(j) As String
+        Dim spelernummer(j) As String
+        Dim spelerscore(j) As String
         Dim spelerping(j) As String
         Dim spelerip(j) As String
-        Dim spelerscore(j) As String
         Dim spelernaam(j) As String
 
         Dim cntr As Integer = 0
@@ -65,8 +65,8 @@ Public Class Main
                 Loop While i < res.Length - 1
                 res = res.Trim(CType(" ", Char))
                 nieuwestatus(y) = res
-                ' Fields are picked by how many spaces precede them: the first goes to iets, the
-                ' second to spelerping and the third to spelerip. The loop stops at the fourth
+                ' Fields are picked by how many spaces precede them: the first goes to spelernummer,
+                ' the second to spelerscore and the third to spelerping. The loop stops at the fourth
                 ' space, so einder then marks where the name starts.
                 Dim beginpositie As Integer = 1
                 Dim einder As Integer = 0
@@ -76,11 +76,11 @@ Public Class Main
 
                         Select Case beginpositie
                             Case 1
-                                iets(cntr) = nieuwestatus(y).Substring(einder, x - einder)
+                                spelernummer(cntr) = nieuwestatus(y).Substring(einder, x - einder)
                             Case 2
-                                spelerping(cntr) = nieuwestatus(y).Substring(einder, x - einder)
+                                spelerscore(cntr) = nieuwestatus(y).Substring(einder, x - einder)
                             Case 3
-                                spelerip(cntr) = nieuwestatus(y).Substring(einder, x - einder)
+                                spelerping(cntr) = nieuwestatus(y).Substring(einder, x - einder)
                             Case 4
                                 Exit For
                         End Select
@@ -92,21 +92,21 @@ Public Class Main
 
                 Next
 
-                Dim ipstart As Integer = einder
+                Dim naamstart As Integer = einder
                 einder = nieuwestatus(y).Length - 1
                 beginpositie = 1
                 ' Scans the line from the right. The field after the third space from the end
-                ' becomes spelerscore. At the fifth space, the name is cut from ipstart up to just
+                ' becomes spelerip. At the fifth space, the name is cut from naamstart up to just
                 ' before the fourth space from the end, so a name with spaces stays whole.
-                ' Example: "a b c Big Al d e f g" gives spelerscore "e" and the name "Big Al".
+                ' Example: "a b c Big Al d e f g" gives spelerip "e" and the name "Big Al".
                 For tz As Integer = nieuwestatus(y).Length - 1 To 0 Step -1
 
                     If nieuwestatus(y)(tz) = " " Then
                         Select Case beginpositie
                             Case 3
-                                spelerscore(cntr) = nieuwestatus(y).Substring(tz + 1, (einder - tz))
+                                spelerip(cntr) = nieuwestatus(y).Substring(tz + 1, (einder - tz))
                             Case 5
-                                spelernaam(cntr) = nieuwestatus(y).Substring(ipstart, (einder - ipstart) + 1).Trim(CType("^", Char))
+                                spelernaam(cntr) = nieuwestatus(y).Substring(naamstart, (einder - naamstart) + 1).Trim(CType("^", Char))
                                 Exit For
                         End Select
 
@@ -124,8 +124,8 @@ Public Class Main
         ' is reported as a rename. An empty name, a different value or a missing ID is reported as
         ' leaving.
         For Each rij As DataGridViewRow In DataGridView1.Rows
-            Dim i As Integer = Array.IndexOf(iets, rij.Cells(0).Value)
-            If i >= 0 AndAlso spelerscore(i) = rij.Cells(2).Value.ToString Then
+            Dim i As Integer = Array.IndexOf(spelernummer, rij.Cells(0).Value)
+            If i >= 0 AndAlso spelerip(i) = rij.Cells(2).Value.ToString Then
 
                 If spelernaam(i) = rij.Cells(1).Value.ToString Then
                 Else
@@ -140,24 +140,24 @@ Public Class Main
                 txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & Chr(13)
             End If
         Next
-        For i As Integer = 0 To UBound(iets) - 1
+        For i As Integer = 0 To UBound(spelernummer) - 1
 
             ' A 999 in this field is set to 0, so it never exceeds the max ping.
-            If spelerip(i) = 999 Then
-                spelerip(i) = 0
+            If spelerping(i) = 999 Then
+                spelerping(i) = 0
             End If
 
             Dim maxping As Integer
             maxping = txtmaxping.Text
 
-            If spelerip(i) = Nothing Then
+            If spelerping(i) = Nothing Then
                 'do nothing when empty because of bot
             Else
 
-                If spelerip(i) > maxping Then
+                If spelerping(i) > maxping Then
                     ' The box below reads these shared fields. Each highpingkick thread is handed its
                     ' own ID and name, as a second kick in the same poll overwrites the fields.
-                    Variabelen.playermethighping = iets(i)
+                    Variabelen.playermethighping = spelernummer(i)
                     Variabelen.playernaammethighping = spelernaam(i)
 
                     ' Shows the count from before this kick; highpingkick raises the counter after
@@ -171,14 +171,14 @@ Public Class Main
 
                             Variabelen.thrd2 = New Thread(AddressOf highpingkick)
                             Variabelen.thrd2.IsBackground = True
-                            Variabelen.thrd2.Start(New String() {iets(i), spelernaam(i)})
+                            Variabelen.thrd2.Start(New String() {spelernummer(i), spelernaam(i)})
 
                         Else
                         End If
                     Else
                         Variabelen.thrd2 = New Thread(AddressOf highpingkick)
                         Variabelen.thrd2.IsBackground = True
-                        Variabelen.thrd2.Start(New String() {iets(i), spelernaam(i)})
+                        Variabelen.thrd2.Start(New String() {spelernummer(i), spelernaam(i)})
                     End If
 
 
@@ -189,13 +189,13 @@ Public Class Main
         'Checking to do the job or not
         Dim b As Integer
         Dim c As Integer = 0
-        For b = 0 To UBound(iets) - 1
+        For b = 0 To UBound(spelernummer) - 1
             ' Every listed player is matched against every IP.dat line. While a banned player
             ' stays listed, the say and kick jobs are queued again on each tick.
             For c = 0 To UBound(bannedips)
-                If spelerscore(b) = bannedips(c) Then
+                If spelerip(b) = bannedips(c) Then
                     lsttodojobs.Items.Add("Say " & RconArgument(spelernaam(b)) & " Will be kicked. Reason: BANNED")
-                    lsttodojobs.Items.Add("Clientkick " & iets(b))
+                    lsttodojobs.Items.Add("Clientkick " & spelernummer(b))
                 End If
             Next
         Next
@@ -205,23 +205,22 @@ Public Class Main
 
         DataGridView1.Rows.Clear()
 
-        For k As Integer = 0 To UBound(iets) - 1
+        For k As Integer = 0 To UBound(spelernummer) - 1
             newrow = New DataGridViewRow
             newrow.CreateCells(DataGridView1)
-            newrow.Cells(0).Value = iets(k)
+            newrow.Cells(0).Value = spelernummer(k)
             newrow.Cells(1).Value = spelernaam(k)
 
-            ' The columns are not filled in name order. The IP column gets spelerscore, the Ping
-            ' column gets spelerip and the Score column gets spelerping. btnban_Click and the
-            ' average above read cells by these positions.
-            newrow.Cells(2).Value = spelerscore(k)
-            newrow.Cells(3).Value = spelerip(k)
-            newrow.Cells(4).Value = spelerping(k)
+            ' btnban_Click, the rename check above and the average below read cells by these
+            ' positions.
+            newrow.Cells(2).Value = spelerip(k)
+            newrow.Cells(3).Value = spelerping(k)
+            newrow.Cells(4).Value = spelerscore(k)
             DataGridView1.Rows.Add(newrow)
 
         Next
 
-        ' Averages the Ping column, which holds spelerip. The quotient is rounded back to an
+        ' Averages the Ping column. The quotient is rounded back to an
         ' Integer, so 50 + 75 over 2 rows gives 62.5, stored as 62. With no rows, 0 / 0 is NaN and
         ' the conversion raises; On Error Resume Next then leaves total at 0.
         Dim total As Integer = 0
@@ -589,7 +588,7 @@ Public Class Main
         Dim fsnaam As FileStream
         Dim fsreason As FileStream
         Dim naam As String = SpelerRij(txtclientnumber.Text).Cells(1).Value.ToString
-        ' Cells(2) holds spelerscore, the value Timer1_Tick matches against IP.dat.
+        ' Cells(2) holds spelerip, the value Timer1_Tick matches against IP.dat.
         Dim playerip As String = SpelerRij(txtclientnumber.Text).Cells(2).Value.ToString
         Dim Reason As String = txtreason.Text
 
