@@ -82,7 +82,7 @@ Partial Class Main
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.iets = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PlayerName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Ip = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Ping = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Score = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -126,8 +126,8 @@ Partial Class Main
         Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Timer4 = New System.Windows.Forms.Timer(Me.components)
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
-        Me.Geen = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.z = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.BannedIp = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.BannedName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Reason = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GroupBox9 = New System.Windows.Forms.GroupBox()
         Me.GroupBox1.SuspendLayout()
@@ -634,7 +634,7 @@ Partial Class Main
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DataGridView1.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.iets, Me.Ip, Me.Ping, Me.Score})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.PlayerName, Me.Ip, Me.Ping, Me.Score})
         Me.DataGridView1.Location = New System.Drawing.Point(12, 119)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.ReadOnly = True
@@ -660,12 +660,12 @@ Partial Class Main
         Me.ID.ReadOnly = True
         Me.ID.Width = 30
         '
-        'iets
+        'PlayerName
         '
-        Me.iets.HeaderText = "Name"
-        Me.iets.Name = "iets"
-        Me.iets.ReadOnly = True
-        Me.iets.Width = 220
+        Me.PlayerName.HeaderText = "Name"
+        Me.PlayerName.Name = "PlayerName"
+        Me.PlayerName.ReadOnly = True
+        Me.PlayerName.Width = 220
         '
         'Ip
         '
@@ -1032,23 +1032,23 @@ Partial Class Main
         Me.DataGridView2.AllowUserToAddRows = False
         Me.DataGridView2.AllowUserToDeleteRows = False
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Geen, Me.z, Me.Reason})
+        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.BannedIp, Me.BannedName, Me.Reason})
         Me.DataGridView2.Location = New System.Drawing.Point(6, 19)
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView2.Size = New System.Drawing.Size(349, 303)
         Me.DataGridView2.TabIndex = 2
         '
-        'Geen
+        'BannedIp
         '
-        Me.Geen.HeaderText = "IP"
-        Me.Geen.Name = "Geen"
+        Me.BannedIp.HeaderText = "IP"
+        Me.BannedIp.Name = "BannedIp"
         '
-        'z
+        'BannedName
         '
-        Me.z.HeaderText = "Naam"
-        Me.z.Name = "z"
-        Me.z.Width = 200
+        Me.BannedName.HeaderText = "Naam"
+        Me.BannedName.Name = "BannedName"
+        Me.BannedName.Width = 200
         '
         'Reason
         '
@@ -1202,7 +1202,7 @@ Partial Class Main
     Private WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents ID As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents iets As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PlayerName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Ip As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Ping As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Score As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -1212,8 +1212,8 @@ Partial Class Main
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
     Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
-    Friend WithEvents Geen As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents z As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BannedIp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BannedName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Reason As System.Windows.Forms.DataGridViewTextBoxColumn
 
 End Class
