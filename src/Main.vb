@@ -19,11 +19,9 @@ Public Class Main
         Dim outputstring As String = RCON.sendCommand("STATUS", txtGameServerIP.Text, txtRconPassword.Text, txtport.Text)
         'filter dubbel spaties
         outputstring = outputstring.Replace("  ", " ")
-        'huidigestatus double space
-        Dim huidigestatus As String = outputstring
         'nieuwestatus new space
         Dim nieuwestatus() As String
-        nieuwestatus = huidigestatus.Split(New Char() {vbLf})
+        nieuwestatus = outputstring.Split(New Char() {vbLf})
 
         ' Assumes the STATUS reply has five lines more than there are players. Example: a reply
         ' split into 9 lines has UBound 8, so j = 3, the arrays hold 4 slots and the loops below
@@ -63,7 +61,7 @@ Public Class Main
                     End If
                     i = i + 1
                 Loop While i < res.Length - 1
-                res = res.Trim(CType(" ", Char))
+                res = res.Trim(" "c)
                 nieuwestatus(y) = res
                 ' Fields are picked by how many spaces precede them: the first goes to spelernummer,
                 ' the second to spelerscore and the third to spelerping. The loop stops at the fourth
@@ -106,7 +104,7 @@ Public Class Main
                             Case 3
                                 spelerip(cntr) = nieuwestatus(y).Substring(tz + 1, (einder - tz))
                             Case 5
-                                spelernaam(cntr) = nieuwestatus(y).Substring(naamstart, (einder - naamstart) + 1).Trim(CType("^", Char))
+                                spelernaam(cntr) = nieuwestatus(y).Substring(naamstart, (einder - naamstart) + 1).Trim("^"c)
                                 Exit For
                         End Select
 
@@ -130,14 +128,14 @@ Public Class Main
                 If spelernaam(i) = rij.Cells(1).Value.ToString Then
                 Else
                     If spelernaam(i) = "" Then
-                        txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & Chr(13)
+                        txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & vbCr
                     Else
-                        txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " Changed his  name to " & spelernaam(i) & Chr(13)
+                        txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " Changed his  name to " & spelernaam(i) & vbCr
 
                     End If
                 End If
             Else
-                txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & Chr(13)
+                txtNotifie.Text = txtNotifie.Text & rij.Cells(1).Value.ToString & " has left the server ! " & vbCr
             End If
         Next
         For i As Integer = 0 To UBound(spelernummer) - 1
@@ -162,7 +160,7 @@ Public Class Main
 
                     ' Shows the count from before this kick; highpingkick raises the counter after
                     ' queueing.
-                    lblhighpingkicks.Text = (Variabelen.highpingcounter).ToString
+                    lblhighpingkicks.Text = Variabelen.highpingcounter.ToString
                     If Me.chaskfirst.Checked = True Then
                         Dim sResp As DialogResult
                         sResp = MessageBox.Show("Player " & Variabelen.playernaammethighping & " got a too high ping!  Kick him ? yes or no ?", "Caption", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
@@ -244,7 +242,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("map: ") = True Then
                 mapstring = mapstring.Replace("map: ", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -369,7 +367,7 @@ Public Class Main
                 ' width. Each value keeps the CR added here.
                 If mapstring.StartsWith("sv_maxclients        :") = True Then
                     mapstring = mapstring.Replace("sv_maxclients        :", "")
-                    mapnaam.Text += mapstring & Chr(13)
+                    mapnaam.Text += mapstring & vbCr
                 End If
             Next
 
@@ -379,7 +377,7 @@ Public Class Main
             For Each mapstring As String In rtb.Lines
                 If mapstring.StartsWith("sv_hostname          :") = True Then
                     mapstring = mapstring.Replace("sv_hostname          :", "")
-                    mapnaam.Text += mapstring & Chr(13)
+                    mapnaam.Text += mapstring & vbCr
                 End If
             Next
 
@@ -424,7 +422,7 @@ Public Class Main
         ' The kick is counted when it is queued, not when the server runs it.
         Variabelen.kickcounter = Variabelen.kickcounter + 1
         lblkickcount.Text = Variabelen.kickcounter.ToString
-        txtNotifie.Text += "Player has been kicked ! " & Chr(13)
+        txtNotifie.Text += "Player has been kicked ! " & vbCr
 
     End Sub
 
@@ -443,7 +441,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("ip                   :") = True Then
                 mapstring = mapstring.Replace("ip                   :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -453,7 +451,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("name                 :") = True Then
                 mapstring = mapstring.Replace("name                 :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -463,7 +461,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("dm_playermodel       :") = True Then
                 mapstring = mapstring.Replace("dm_playermodel       :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -473,7 +471,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("dm_playergermanmodel :") = True Then
                 mapstring = mapstring.Replace("dm_playergermanmodel :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -483,7 +481,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("qport                :") = True Then
                 mapstring = mapstring.Replace("qport                :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -493,7 +491,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("rate                 :") = True Then
                 mapstring = mapstring.Replace("rate                 :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -518,7 +516,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("sv_maxclients        :") = True Then
                 mapstring = mapstring.Replace("sv_maxclients        :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -528,7 +526,7 @@ Public Class Main
         For Each mapstring As String In rtb.Lines
             If mapstring.StartsWith("sv_hostname          :") = True Then
                 mapstring = mapstring.Replace("sv_hostname          :", "")
-                mapnaam.Text += mapstring & Chr(13)
+                mapnaam.Text += mapstring & vbCr
             End If
         Next
 
@@ -552,8 +550,8 @@ Public Class Main
                 ' exception it stays first and is retried on the next tick, 3 s later.
                 Dim huidigestatus As String = Variabelen.rcon1.sendCommand(lsttodojobs.Items(0).ToString, txtGameServerIP.Text, txtRconPassword.Text, txtport.Text)
                 ' LF becomes CRLF for display in txtNotifie.
-                huidigestatus = huidigestatus.Replace(Chr(10), Chr(13) & Chr(10))
-                txtNotifie.Text += huidigestatus & Chr(13)
+                huidigestatus = huidigestatus.Replace(vbLf, vbCrLf)
+                txtNotifie.Text += huidigestatus & vbCr
                 lsttodojobs.Items.RemoveAt(0)
                 lsttodojobs.Refresh()
                 txtNotifie.Focus()

@@ -121,7 +121,7 @@ Public Class PlayerListTests
             h.Click("btndumpuser")
 
             Assert.Equal({"Big Al", "127.0.0.1:28960", "1201", "25000", "american_army", "german_panzer"},
-                         {"lbldumpusername", "lbldumpuserip", "lbldumpuserqport", "lbldumpuserrate", "lbldumpuserallies", "lbldumpuseraxis"}.Select(Function(l) h.Text(l).TrimEnd(ChrW(13))))
+                         {"lbldumpusername", "lbldumpuserip", "lbldumpuserqport", "lbldumpuserrate", "lbldumpuserallies", "lbldumpuseraxis"}.Select(Function(l) h.Text(l).TrimEnd(vbCr)))
         End Using
     End Sub
 
