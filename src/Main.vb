@@ -358,33 +358,33 @@ Public Class Main
             Dim huidigestatus As String = RCON.sendCommand("Serverinfo", txtGameServerIP.Text, txtRconPassword.Text, txtport.Text)
 
 
-            Dim mapnaam As New RichTextBox
+            Dim waarde As New RichTextBox
             Dim rtb As New RichTextBox
             rtb.Text = huidigestatus
 
-            For Each mapstring As String In rtb.Lines
+            For Each regel As String In rtb.Lines
                 ' The key includes its padding spaces, so a match needs the server's exact column
                 ' width. Each value keeps the CR added here.
-                If mapstring.StartsWith("sv_maxclients        :") = True Then
-                    mapstring = mapstring.Replace("sv_maxclients        :", "")
-                    mapnaam.Text += mapstring & vbCr
+                If regel.StartsWith("sv_maxclients        :") = True Then
+                    regel = regel.Replace("sv_maxclients        :", "")
+                    waarde.Text += regel & vbCr
                 End If
             Next
 
-            Variabelen.serverslots = mapnaam.Text
-            mapnaam.Clear()
+            Variabelen.serverslots = waarde.Text
+            waarde.Clear()
 
-            For Each mapstring As String In rtb.Lines
-                If mapstring.StartsWith("sv_hostname          :") = True Then
-                    mapstring = mapstring.Replace("sv_hostname          :", "")
-                    mapnaam.Text += mapstring & vbCr
+            For Each regel As String In rtb.Lines
+                If regel.StartsWith("sv_hostname          :") = True Then
+                    regel = regel.Replace("sv_hostname          :", "")
+                    waarde.Text += regel & vbCr
                 End If
             Next
 
-            Variabelen.hostname = mapnaam.Text
+            Variabelen.hostname = waarde.Text
             lblhostname.Text = Variabelen.hostname
             ToolStripStatusLabel3.Text = Variabelen.hostname
-            mapnaam.Clear()
+            waarde.Clear()
 
 
         End If
@@ -434,69 +434,69 @@ Public Class Main
         ' value, joined with CR.
         Dim dumpuserdata As String = RCON.sendCommand("dumpuser " & RconArgument(naam), txtGameServerIP.Text, txtRconPassword.Text, txtport.Text)
 
-        Dim mapnaam As New RichTextBox
+        Dim waarde As New RichTextBox
         Dim rtb As New RichTextBox
         rtb.Text = dumpuserdata
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("ip                   :") = True Then
-                mapstring = mapstring.Replace("ip                   :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("ip                   :") = True Then
+                regel = regel.Replace("ip                   :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        lbldumpuserip.Text = mapnaam.Text
-        mapnaam.Clear()
+        lbldumpuserip.Text = waarde.Text
+        waarde.Clear()
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("name                 :") = True Then
-                mapstring = mapstring.Replace("name                 :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("name                 :") = True Then
+                regel = regel.Replace("name                 :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        lbldumpusername.Text = mapnaam.Text
-        mapnaam.Clear()
+        lbldumpusername.Text = waarde.Text
+        waarde.Clear()
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("dm_playermodel       :") = True Then
-                mapstring = mapstring.Replace("dm_playermodel       :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("dm_playermodel       :") = True Then
+                regel = regel.Replace("dm_playermodel       :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        lbldumpuserallies.Text = mapnaam.Text
-        mapnaam.Clear()
+        lbldumpuserallies.Text = waarde.Text
+        waarde.Clear()
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("dm_playergermanmodel :") = True Then
-                mapstring = mapstring.Replace("dm_playergermanmodel :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("dm_playergermanmodel :") = True Then
+                regel = regel.Replace("dm_playergermanmodel :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        lbldumpuseraxis.Text = mapnaam.Text
-        mapnaam.Clear()
+        lbldumpuseraxis.Text = waarde.Text
+        waarde.Clear()
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("qport                :") = True Then
-                mapstring = mapstring.Replace("qport                :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("qport                :") = True Then
+                regel = regel.Replace("qport                :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        lbldumpuserqport.Text = mapnaam.Text
-        mapnaam.Clear()
+        lbldumpuserqport.Text = waarde.Text
+        waarde.Clear()
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("rate                 :") = True Then
-                mapstring = mapstring.Replace("rate                 :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("rate                 :") = True Then
+                regel = regel.Replace("rate                 :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        lbldumpuserrate.Text = mapnaam.Text
-        mapnaam.Clear()
+        lbldumpuserrate.Text = waarde.Text
+        waarde.Clear()
 
     End Sub
 
@@ -509,31 +509,31 @@ Public Class Main
         Dim huidigestatus As String = Variabelen.rcon.sendCommand("Serverinfo", txtGameServerIP.Text, txtRconPassword.Text, txtport.Text)
 
 
-        Dim mapnaam As New RichTextBox
+        Dim waarde As New RichTextBox
         Dim rtb As New RichTextBox
         rtb.Text = huidigestatus
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("sv_maxclients        :") = True Then
-                mapstring = mapstring.Replace("sv_maxclients        :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("sv_maxclients        :") = True Then
+                regel = regel.Replace("sv_maxclients        :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        Variabelen.serverslots = mapnaam.Text
-        mapnaam.Clear()
+        Variabelen.serverslots = waarde.Text
+        waarde.Clear()
 
-        For Each mapstring As String In rtb.Lines
-            If mapstring.StartsWith("sv_hostname          :") = True Then
-                mapstring = mapstring.Replace("sv_hostname          :", "")
-                mapnaam.Text += mapstring & vbCr
+        For Each regel As String In rtb.Lines
+            If regel.StartsWith("sv_hostname          :") = True Then
+                regel = regel.Replace("sv_hostname          :", "")
+                waarde.Text += regel & vbCr
             End If
         Next
 
-        Variabelen.hostname = mapnaam.Text
+        Variabelen.hostname = waarde.Text
         lblhostname.Text = Variabelen.hostname
         ToolStripStatusLabel3.Text = Variabelen.hostname
-        mapnaam.Clear()
+        waarde.Clear()
 
         Variabelen.kickcounter = 0
         Variabelen.highpingcounter = 0
