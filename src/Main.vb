@@ -682,14 +682,14 @@ Public Class Main
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Dim ipbestaand As String = "IP.dat"
         Dim naambestaand As String = "Name.dat"
-        Dim brontbestaand As String = "Reason.dat"
+        Dim redenbestaand As String = "Reason.dat"
 
         ' All three files must exist. If any one is missing, all three are recreated, and New
         ' StreamWriter truncates the ones that already existed. The tick then retries after 1 s.
-        If File.Exists(ipbestaand) And File.Exists(naambestaand) And File.Exists(brontbestaand) Then
+        If File.Exists(ipbestaand) And File.Exists(naambestaand) And File.Exists(redenbestaand) Then
             Dim ips() As String = File.ReadAllLines("IP.dat")
             Dim namen() As String = File.ReadAllLines("Name.dat")
-            Dim brontcode() As String = File.ReadAllLines("Reason.dat")
+            Dim redenen() As String = File.ReadAllLines("Reason.dat")
             Dim newrow As DataGridViewRow
 
 
@@ -702,7 +702,7 @@ Public Class Main
                 newrow.CreateCells(DataGridView2)
                 newrow.Cells(0).Value = ips(k)
                 newrow.Cells(1).Value = namen(k)
-                newrow.Cells(2).Value = brontcode(k)
+                newrow.Cells(2).Value = redenen(k)
                 DataGridView2.Rows.Add(newrow)
             Next
 
