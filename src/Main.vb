@@ -585,9 +585,10 @@ Public Class Main
         Dim fsip As FileStream
         Dim fsnaam As FileStream
         Dim fsreason As FileStream
-        Dim naam As String = SpelerRij(txtclientnumber.Text).Cells(1).Value.ToString
+        Dim rij As DataGridViewRow = SpelerRij(txtclientnumber.Text)
+        Dim naam As String = rij.Cells(1).Value.ToString
         ' Cells(2) holds spelerip, the value Timer1_Tick matches against IP.dat.
-        Dim playerip As String = SpelerRij(txtclientnumber.Text).Cells(2).Value.ToString
+        Dim playerip As String = rij.Cells(2).Value.ToString
         Dim Reason As String = txtreason.Text
 
         ' Each file gets one appended line, and Timer4_Tick pairs them by line index, so the three
